@@ -1,0 +1,138 @@
+Imports System.IO
+
+Namespace NORTARIO
+Partial Public Class Form1
+    Inherits Form
+
+    ''' <summary>
+    ''' Each close step has its own Try so that one failure cannot skip the later steps. Exceptions
+    ''' are dropped because the form is closing anyway.
+    ''' </summary>
+    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs)
+        Try
+            '仅在串口打开挂起状态需要关闭
+            If (Port_State.m_IsOpen()) Then
+                Packet.Send_Zero(Me, &H20, &H10, &H0, &H0, &H0)
+            End If
+        Catch ex As Exception
+        End Try
+        Try
+            Scope.Close_Scope()
+        Catch ex As Exception
+        End Try
+
+        Try
+            Current_Data.Close()
+            Sensor_Data.Close()
+        Catch ex As Exception
+        End Try
+
+        Try
+            ' ReleaseMutex throws unless the calling thread owns the mutex. That exception is
+            ' swallowed here.
+            _appMutex.ReleaseMutex()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Sub OnRead(ByVal pHandle As Integer)
+
+        If (Serial_Over.OnReceive(pHandle, _rawReadBuffer(Info_header))) Then
+
+            Select Case _rawReadBuffer(Info_read)
+                Case Cmd_write
+                    If (_rawReadBuffer(Info_Addr) = _deviceAddress) Then
+                        ' The device state is only enabled when Flag_Send_H is Disable.
+                        If (Current_Data.Flag_Send_H = Disable) Then _deviceState = Enable
+                        MessageBox.Show(Info_ack)
+                    Else
+                        MessageBox.Show(Info_ack_err)
+                    End If
+                Case Cmd_Write_state
+                    If (_rawReadBuffer(Info_Addr) = _deviceAddress) Then
+                        MessageBox.Show(Info_state_ack)
+                    Else
+                        MessageBox.Show(Info_state_err)
+                    End If
+                Case Cmd_Scan
+                    MessageBox.Show(ByteToHexString(_rawReadBuffer(Info_Addr)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_Code)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_CRC)))
+                Case Cmd_State
+                    _lastCommand2 = _rawReadBuffer(Info_state)
+                    Current_Data.Label_State.Text = CStr(_lastCommand2 / State_Scale)
+                Case Cmd_Sample
+                    ' These range checks depend on the declaration order of the Protocols members.
+                    If (Sensor_Protocol >= Protocols.Sensor_100Acc_A AndAlso Sensor_Protocol <= Protocols.Sensor_Inclinometer_NO_pose) Then
+                        _sampleCountMin = _rawReadBuffer(Info_Sample_Ack_LSB)
+                        _sampleCountMax = _rawReadBuffer(Info_Sample_Data_LSB)
+                        ' The high byte comes from the Data field and the low byte from the Ack
+                        ' field. This pairing differs from the other protocol branches.
+                        _sampleCountMax <<= 8
+                        _gainFactor = _sampleCountMax Or _sampleCountMin
+                        ' Raw values above &H8000 have &HFFFF subtracted. For example, 65534
+                        ' becomes -1 and is shown as -0.01.
+                        If (_gainFactor > &H8000) Then _gainFactor -= &HFFFF
+                        _gainFactor /= 100
+                        _sampleCountMin = _rawReadBuffer(Info_Sample_Ack_2LSB)
+                        _sampleCountMax = _rawReadBuffer(Info_Sample_Data_2LSB)
+                        _sampleCountMax <<= 8
+                        _firstOffset = _sampleCountMax Or _sampleCountMin
+                        If (_firstOffset > &H8000) Then _firstOffset -= &HFFFF
+                        _firstOffset /= 100
+                        Sensor_Value_A.Text = Format(_firstOffset, Value_Format).ToString()
+                        Sensor_Value_B.Text = Format(_gainFactor, Value_Format).ToString()
+                    ElseIf (Sensor_Protocol = Protocols.Sensor_Leavl) Then
+                        _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
+                        _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
+                        ' _offsetX is a Short, so shifting the high byte left by 8 already carries
+                        ' the sign. High &HFF and low &H38 give -200, shown as -2.00, with no
+                        ' correction step.
+                        _offsetX <<= 8
+                        _gainFactor = (_offsetX Or _offsetY) / 100
+                        _offsetY = _rawReadBuffer(Info_Sample_Ack_LSB)
+                        _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
+                        _offsetX <<= 8
+                        _firstOffset = (_offsetX Or _offsetY) / 100
+                        Sensor_Value_A.Text = Format(_firstOffset, Value_Format).ToString()
+                        Sensor_Value_B.Text = Format(_gainFactor, Value_Format).ToString()
+                    ElseIf (Sensor_Protocol >= Protocols.Sensor_100Gyr_A AndAlso Sensor_Protocol <= Protocols.Sensor_900Gyr_ZAxes) Then
+                        _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
+                        _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
+                        _offsetX <<= 8
+                        _gainFactor = (_offsetX Or _offsetY) / 100
+                        _offsetY = _rawReadBuffer(Info_Sample_Ack_LSB)
+                        _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
+                        _offsetX <<= 8
+                        _firstOffset = (_offsetX Or _offsetY) / 100
+                        Sensor_Value_A.Text = Format(_firstOffset, Gyro_Format).ToString()
+                        Sensor_Value_B.Text = Format(_gainFactor, Gyro_Format).ToString()
+                    End If
+                    ' This is cleared after every sample reply, even when no protocol branch
+                    ' matched.
+                    _lastCommand = Disable
+                    If (_isLogging) Then
+                        _logRecord = Format(_channelIndex, Index_Format) & Format(Now, Time_Format)
+                        _logRecord &= Log_Split & Sensor_Value_B.Text & Log_Split_Value & Sensor_Value_A.Text & EndLine
+                        _channelIndex += 1
+                        ' The index wraps to 0, so record numbers repeat after Log_Max_Count
+                        ' entries.
+                        If (_channelIndex >= Log_Max_Count) Then _channelIndex = 0
+                        Try
+                            ' A failed append is ignored. The reading stays on screen, but the
+                            ' record is lost and the index has already moved on.
+                            File.AppendAllText(_dataFilePath, _logRecord)
+                        Catch ex As Exception
+                        End Try
+                    End If
+                Case cmd_Set_Zero
+                    ' Any other state byte is ignored without a message.
+                    If (_rawReadBuffer(Info_State) = &H4D) Then
+                        ToggleLED1.State = True
+                        MessageBox.Show(Info_zero_ack)
+                    End If
+            End Select
+        End If
+
+    End Sub
+End Class
+
+End Namespace

@@ -1,0 +1,57 @@
+Imports App.Sentinels
+
+Namespace NORTARIO
+    Partial Public Class Form1
+        Inherits System.Windows.Forms.Form
+
+#Region "变量定义"
+
+#End Region
+
+#Region "窗体函数注册"
+
+        Private Sub UpdateControlStates(sender As Object, e As EventArgs)
+            If BalsaHolder.Invoke(TeakHolder.Invoke(Me)) Then
+                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.GetValue(1292)), MessageReader.GetValue(1296))
+            Else
+                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.GetValue(1300)), MessageReader.GetValue(1304))
+            End If
+        End Sub
+
+        Private Sub SendDeviceSettings(sender As Object, e As EventArgs)
+            ' Or evaluates both operands, so both state reads always run, even when the first is
+            ' already true.
+            If JasmineHolder.Invoke(Singleton042.Invoke(Me)) Or JasmineHolder.Invoke(Marker59.Invoke(Me)) Then
+                If Not SentinelHolderQuartz.Invoke(Marker133.Invoke(Me)) Then
+                    ' DeviceId goes out as-is in the settings command; it is 0 if it was never
+                    ' assigned.
+                    SentinelHolderYttrium.Run(Me, CByte(MessageReader.GetValue(1308)), DeviceId, CByte(MessageReader.GetValue(1312)), CByte(MessageReader.GetValue(1316)), CByte(MessageReader.GetValue(1320)))
+                    ' Option states are reset only after a send; a failed send skips the reset.
+                    Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.GetValue(1324) <> 0)
+                    Marker37.Invoke(Marker133.Invoke(Me), MessageReader.GetValue(1328) <> 0)
+                End If
+            End If
+        End Sub
+
+        Private Sub RefreshCheckStates(sender As Object, e As EventArgs)
+            Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.GetValue(1332) <> 0)
+            Marker37.Invoke(Marker133.Invoke(Me), MessageReader.GetValue(1336) <> 0)
+        End Sub
+
+#End Region
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            Try
+                If disposing Then
+                    If _components IsNot Nothing Then
+                        _components.Dispose()
+                    End If
+                End If
+            Finally
+                MyBase.Dispose(disposing)
+            End Try
+        End Sub
+
+    End Class
+End Namespace
