@@ -11,19 +11,19 @@ Partial Public Class Form1
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs)
         Try
             '仅在串口打开挂起状态需要关闭
-            If (Port_State.m_IsOpen()) Then
-                Packet.Send_Zero(Me, &H20, &H10, &H0, &H0, &H0)
+            If (DWBOARD_CONNECTION_Flag) Then
+                SEND_CMD(&H20, &H10, &H0, &H0, &H0)
             End If
         Catch ex As Exception
         End Try
         Try
-            Scope.Close_Scope()
+            Timer_READ.Stop()
         Catch ex As Exception
         End Try
 
         Try
-            Current_Data.Close()
-            Sensor_Data.Close()
+            Form_Set.Close()
+            Form_Support_Module.Close()
         Catch ex As Exception
         End Try
 
@@ -37,13 +37,13 @@ Partial Public Class Form1
 
     Public Sub OnRead(ByVal pHandle As Integer)
 
-        If (Serial_Over.OnReceive(pHandle, _rawReadBuffer(Info_header))) Then
+        If (DeviceHandleApi.Read(pHandle, _rawReadBuffer(Info_header))) Then
 
             Select Case _rawReadBuffer(Info_read)
                 Case Cmd_write
                     If (_rawReadBuffer(Info_Addr) = _deviceAddress) Then
                         ' The device state is only enabled when Flag_Send_H is Disable.
-                        If (Current_Data.Flag_Send_H = Disable) Then _deviceState = Enable
+                        If (Form_Set.Flag_Send_H = Disable) Then _deviceState = Enable
                         MessageBox.Show(Info_ack)
                     Else
                         MessageBox.Show(Info_ack_err)
@@ -58,7 +58,7 @@ Partial Public Class Form1
                     MessageBox.Show(ByteToHexString(_rawReadBuffer(Info_Addr)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_Code)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_CRC)))
                 Case Cmd_State
                     _lastCommand2 = _rawReadBuffer(Info_state)
-                    Current_Data.Label_State.Text = CStr(_lastCommand2 / State_Scale)
+                    Form_Set.LB_EMISSIVITY.Text = CStr(_lastCommand2 / State_Scale)
                 Case Cmd_Sample
                     ' These range checks depend on the declaration order of the Protocols members.
                     If (Sensor_Protocol >= Protocols.Sensor_100Acc_A AndAlso Sensor_Protocol <= Protocols.Sensor_Inclinometer_NO_pose) Then
@@ -78,8 +78,8 @@ Partial Public Class Form1
                         _firstOffset = _sampleCountMax Or _sampleCountMin
                         If (_firstOffset > &H8000) Then _firstOffset -= &HFFFF
                         _firstOffset /= 100
-                        Sensor_Value_A.Text = Format(_firstOffset, Value_Format).ToString()
-                        Sensor_Value_B.Text = Format(_gainFactor, Value_Format).ToString()
+                        LB_SENSOR.Text = Format(_firstOffset, Value_Format).ToString()
+                        LB_OBJECT.Text = Format(_gainFactor, Value_Format).ToString()
                     ElseIf (Sensor_Protocol = Protocols.Sensor_Leavl) Then
                         _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
@@ -92,8 +92,8 @@ Partial Public Class Form1
                         _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
                         _offsetX <<= 8
                         _firstOffset = (_offsetX Or _offsetY) / 100
-                        Sensor_Value_A.Text = Format(_firstOffset, Value_Format).ToString()
-                        Sensor_Value_B.Text = Format(_gainFactor, Value_Format).ToString()
+                        LB_SENSOR.Text = Format(_firstOffset, Value_Format).ToString()
+                        LB_OBJECT.Text = Format(_gainFactor, Value_Format).ToString()
                     ElseIf (Sensor_Protocol >= Protocols.Sensor_100Gyr_A AndAlso Sensor_Protocol <= Protocols.Sensor_900Gyr_ZAxes) Then
                         _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
@@ -103,15 +103,15 @@ Partial Public Class Form1
                         _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
                         _offsetX <<= 8
                         _firstOffset = (_offsetX Or _offsetY) / 100
-                        Sensor_Value_A.Text = Format(_firstOffset, Gyro_Format).ToString()
-                        Sensor_Value_B.Text = Format(_gainFactor, Gyro_Format).ToString()
+                        LB_SENSOR.Text = Format(_firstOffset, Gyro_Format).ToString()
+                        LB_OBJECT.Text = Format(_gainFactor, Gyro_Format).ToString()
                     End If
                     ' This is cleared after every sample reply, even when no protocol branch
                     ' matched.
                     _lastCommand = Disable
                     If (_isLogging) Then
                         _logRecord = Format(_channelIndex, Index_Format) & Format(Now, Time_Format)
-                        _logRecord &= Log_Split & Sensor_Value_B.Text & Log_Split_Value & Sensor_Value_A.Text & EndLine
+                        _logRecord &= Log_Split & LB_OBJECT.Text & Log_Split_Value & LB_SENSOR.Text & EndLine
                         _channelIndex += 1
                         ' The index wraps to 0, so record numbers repeat after Log_Max_Count
                         ' entries.

@@ -58,17 +58,17 @@ Partial Public Class Form1
     Private Sub OnSaveClick(ByVal sender As Object, ByVal e As EventArgs)
         ' Comparing a String with <> Nothing treats Nothing as empty text, so any blank box fails
         ' this check.
-        If TextBox1.Text <> Nothing And TextBox2.Text <> Nothing And TextBox3.Text <> Nothing Then
+        If TB_YEAR_NEW.Text <> Nothing And TB_MONTH_NEW.Text <> Nothing And TB_DAY_NEW.Text <> Nothing Then
             ' Each entry has its own upper limit. Blank and out-of-range input get the same
             ' message.
-            If Val(TextBox1.Text) < MessageReader.ReadDouble(924) And Val(TextBox2.Text) < MessageReader.ReadDouble(932) And Val(TextBox3.Text) < MessageReader.ReadDouble(940) Then
-                CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(948)), CByte(MessageReader.ReadInt32(952)), CByte(TextBox1.Text), CByte(TextBox2.Text), CByte(TextBox3.Text))
+            If Val(TB_YEAR_NEW.Text) < MessageReader.ReadDouble(924) And Val(TB_MONTH_NEW.Text) < MessageReader.ReadDouble(932) And Val(TB_DAY_NEW.Text) < MessageReader.ReadDouble(940) Then
+                CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(948)), CByte(MessageReader.ReadInt32(952)), CByte(TB_YEAR_NEW.Text), CByte(TB_MONTH_NEW.Text), CByte(TB_DAY_NEW.Text))
                 Return
             End If
-            MessageBox.Show(ResourceText.GetText(754))
+            MessageBox.Show(ResourceText.GetString(754))
             Return
         End If
-        MessageBox.Show(ResourceText.GetText(754))
+        MessageBox.Show(ResourceText.GetString(754))
     End Sub
 
     Public Sub SEND_CMD(ByVal CMD As Byte, ByVal Datum1 As Byte, ByVal Datum2 As Byte, ByVal Datum3 As Byte, ByVal Datum4 As Byte)
@@ -117,9 +117,9 @@ Partial Public Class Form1
             _dragPoint.X = Me.Location.X - (_graphOrigin.X - e.X)
             _dragPoint.Y = Me.Location.Y - (_graphOrigin.Y - e.Y)
             Me.Location = _dragPoint
-            ' Form5 follows with a fixed horizontal offset and the same Y.
+            ' Form_Set follows with a fixed horizontal offset and the same Y.
             _dragPoint.X = _dragPoint.X + MessageReader.ReadInt32(1040)
-            Form5.Location = _dragPoint
+            Form_Set.Location = _dragPoint
         End If
     End Sub
 End Class

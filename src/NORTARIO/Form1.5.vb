@@ -12,9 +12,9 @@ Namespace NORTARIO
 
         Private Sub UpdateControlStates(sender As Object, e As EventArgs)
             If BalsaHolder.Invoke(TeakHolder.Invoke(Me)) Then
-                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.GetValue(1292)), MessageReader.GetValue(1296))
+                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.ReadInt32(1292)), MessageReader.ReadInt32(1296))
             Else
-                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.GetValue(1300)), MessageReader.GetValue(1304))
+                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.ReadInt32(1300)), MessageReader.ReadInt32(1304))
             End If
         End Sub
 
@@ -25,17 +25,17 @@ Namespace NORTARIO
                 If Not SentinelHolderQuartz.Invoke(Marker133.Invoke(Me)) Then
                     ' DeviceId goes out as-is in the settings command; it is 0 if it was never
                     ' assigned.
-                    SentinelHolderYttrium.Run(Me, CByte(MessageReader.GetValue(1308)), DeviceId, CByte(MessageReader.GetValue(1312)), CByte(MessageReader.GetValue(1316)), CByte(MessageReader.GetValue(1320)))
+                    CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(1308)), DeviceId, CByte(MessageReader.ReadInt32(1312)), CByte(MessageReader.ReadInt32(1316)), CByte(MessageReader.ReadInt32(1320)))
                     ' Option states are reset only after a send; a failed send skips the reset.
-                    Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.GetValue(1324) <> 0)
-                    Marker37.Invoke(Marker133.Invoke(Me), MessageReader.GetValue(1328) <> 0)
+                    Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.ReadInt32(1324) <> 0)
+                    Marker37.Invoke(Marker133.Invoke(Me), MessageReader.ReadInt32(1328) <> 0)
                 End If
             End If
         End Sub
 
         Private Sub RefreshCheckStates(sender As Object, e As EventArgs)
-            Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.GetValue(1332) <> 0)
-            Marker37.Invoke(Marker133.Invoke(Me), MessageReader.GetValue(1336) <> 0)
+            Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.ReadInt32(1332) <> 0)
+            Marker37.Invoke(Marker133.Invoke(Me), MessageReader.ReadInt32(1336) <> 0)
         End Sub
 
 #End Region

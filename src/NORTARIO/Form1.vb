@@ -11,6 +11,11 @@ Namespace NORTARIO
         Enum Protocols
             BINARY
             ASCII
+            Sensor_100Acc_A
+            Sensor_Inclinometer_NO_pose
+            Sensor_Leavl
+            Sensor_100Gyr_A
+            Sensor_900Gyr_ZAxes
         End Enum
 
         ''' <summary>
@@ -72,8 +77,8 @@ Namespace NORTARIO
         ''' CByte raises OverflowException for any value outside 0 to 255, under VB's default
         ''' overflow checking, and this fails construction of the form.
         ''' </summary>
-        Private _deviceState As Byte = CByte(MessageReader.ReadInt32(5044))
-        Private _lastCommand As Byte = CByte(MessageReader.ReadInt32(5048))
+        Friend _deviceState As Byte = CByte(MessageReader.ReadInt32(5044))
+        Friend _lastCommand As Byte = CByte(MessageReader.ReadInt32(5048))
 
         Public DWBOARD_CONNECTION_Flag As Boolean = (MessageReader.ReadInt32(5052) <> 0)
         ''' <summary>
@@ -137,6 +142,7 @@ Namespace NORTARIO
 
         Public Sub New()
             InitializeComponent()
+            main = Me
         End Sub
 
         Public Sub OnPlugged(ByVal pHandle As Integer)
@@ -153,7 +159,7 @@ Namespace NORTARIO
                 Singleton131.Invoke(SentinelHolderKunzite.Invoke(Me), Singleton045.Invoke(MessageReader.ReadInt32(56), MessageReader.ReadInt32(60), MessageReader.ReadInt32(64)))
                 Marker46.Invoke(SentinelHolderKunzite.Invoke(Me), ResourceText.GetString(262))
                 ' Each argument is narrowed with CByte, so every value must fit in 0 to 255.
-                SentinelHolderYttrium.Invoke(Me, CByte(MessageReader.ReadInt32(68)), CByte(MessageReader.ReadInt32(72)), CByte(MessageReader.ReadInt32(76)), CByte(MessageReader.ReadInt32(80)), CByte(MessageReader.ReadInt32(84)))
+                CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(68)), CByte(MessageReader.ReadInt32(72)), CByte(MessageReader.ReadInt32(76)), CByte(MessageReader.ReadInt32(80)), CByte(MessageReader.ReadInt32(84)))
                 Singleton109.Invoke(Marker95.Invoke(Me), MessageReader.ReadInt32(88) <> 0)
                 Singleton109.Invoke(Singleton046.Invoke(Me), MessageReader.ReadInt32(92) <> 0)
                 Singleton109.Invoke(Marker76.Invoke(ApplicationResources.ResourceSet.Instance), MessageReader.ReadInt32(96) <> 0)

@@ -36,29 +36,29 @@ Public Class Form_Set
     End Sub
 
     Public Sub BT_READ_EMISSIVITY_Click(sender As Object, e As EventArgs) Handles BT_READ_EMISSIVITY.Click
-        If Form_Main.Device.DWBOARD_CONNECTION_Flag = True Then
+        If Form1.main.DWBOARD_CONNECTION_Flag = True Then
             Me.LB_EMISSIVITY.Text = "XX"
             ' A read already running only shows the reading text. Only a running set brings up the
             ' busy box.
-            If Form_Main.Device.IF_Read_E_Flag Then
+            If Form1.main._lastCommand Then
                 Me.LB_EMISSIVITY.Text = "正在读取"
                 Exit Sub
-            ElseIf Form_Main.Device.IF_Set_E_Flag Then
+            ElseIf Form1.main._lastCommand Then
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
                 Exit Sub
             End If
-            Dl.Stop_DWBOARD_Set_D100.PC_READ_EMISSIVITY(Form_Main.Device, &H7, Form_Main.Device.ID_485, 0, 0, 0)
+            Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, 0)
         Else
             Dim result As DialogResult = MessageBox.Show("设备未连接上，请重试")
         End If
     End Sub
 
     Private Sub BT_SET_EMISSIVITY_Click(sender As Object, e As EventArgs) Handles BT_SET_EMISSIVITY.Click
-        If Form_Main.Device.DWBOARD_CONNECTION_Flag = True Then
-            If Form_Main.Device.IF_Read_E_Flag Then
+        If Form1.main.DWBOARD_CONNECTION_Flag = True Then
+            If Form1.main._lastCommand Then
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
                 Exit Sub
-            ElseIf Form_Main.Device.IF_Set_E_Flag Then
+            ElseIf Form1.main._lastCommand Then
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
                 Exit Sub
             End If
@@ -66,7 +66,7 @@ Public Class Form_Set
             ' message.
             If CDbl(TextBox_Modify_E_Value.Text) >= 0.00001 And CDbl(TextBox_Modify_E_Value.Text) <= 0.99999 Then
                 Flag_Send_H = &H7
-                Dl.Stop_DWBOARD_Set_D100.PC_READ_EMISSIVITY(Form_Main.Device, &H7, Form_Main.Device.ID_485, 0, 0, CByte(TextBox_Modify_E_Value.Text))
+                Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, CByte(TextBox_Modify_E_Value.Text))
             Else
                 Dim result As DialogResult = MessageBox.Show("设置发射率超出范围")
             End If
@@ -76,10 +76,10 @@ Public Class Form_Set
     End Sub
 
     Private Sub BT_CHANGE_ID_Click(sender As Object, e As EventArgs) Handles BT_CHANGE_ID.Click
-        If Form_Main.Device.DWBOARD_CONNECTION_Flag = True Then
-            ' Sends when any one of the three Ready flags is set.
-            If CBool(Form_Main.Device.IF_Read_E_Ready) Or CBool(Form_Main.Device.IF_Set_E_Ready) Or CBool(Form_Main.Device.IF_Set_ID_Ready) Then
-                Dl.Stop_DWBOARD_Set_D100.PC_READ_EMISSIVITY(Form_Main.Device, &H7, 0, 0, 0, CByte(TextBox_ID.Text))
+        If Form1.main.DWBOARD_CONNECTION_Flag = True Then
+            ' Sends when the board is ready: plugged, or a write was acknowledged.
+            If CBool(Form1.main._deviceState) Then
+                Form1.main.SEND_CMD(&H7, 0, 0, 0, CByte(TextBox_ID.Text))
             Else
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
             End If

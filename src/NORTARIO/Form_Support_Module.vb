@@ -9,8 +9,8 @@ Public Class Form_Support_Module
 
         ' Closing this window unticks the main window's support-module option so both stay in
         ' step.
-        If (Form1.main.check_support_module.Checked) Then
-            Form1.main.check_support_module.CheckState = CheckState.Unchecked
+        If (Form1.main.CheckBox_SensorList.Checked) Then
+            Form1.main.CheckBox_SensorList.CheckState = CheckState.Unchecked
         End If
 
     End Sub
