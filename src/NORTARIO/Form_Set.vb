@@ -66,7 +66,7 @@ Public Class Form_Set
             ' message.
             If CDbl(TextBox_Modify_E_Value.Text) >= 0.00001 And CDbl(TextBox_Modify_E_Value.Text) <= 0.99999 Then
                 Flag_Send_H = &H7
-                Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, CByte(TextBox_Modify_E_Value.Text))
+                Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, CByte(CDbl(TextBox_Modify_E_Value.Text) * State_Scale))
             Else
                 Dim result As DialogResult = MessageBox.Show("设置发射率超出范围")
             End If
