@@ -38,8 +38,8 @@ Public Class Form_Set
     Public Sub BT_READ_EMISSIVITY_Click(sender As Object, e As EventArgs) Handles BT_READ_EMISSIVITY.Click
         If Form1.main.DWBOARD_CONNECTION_Flag = True Then
             Me.LB_EMISSIVITY.Text = "XX"
-            ' A read already running only shows the reading text. Only a running set brings up the
-            ' busy box.
+            ' A read or set already running only shows the reading text: Form1 keeps one busy flag
+            ' for both, so the busy box below is not reached.
             If Form1.main._lastCommand Then
                 Me.LB_EMISSIVITY.Text = "正在读取"
                 Exit Sub
