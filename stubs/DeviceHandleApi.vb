@@ -34,6 +34,7 @@ Friend Module DeviceHandleApi
         _clock = Nothing
         _steps.Clear()
         _devices.Clear()
+        _plugged = 0
         _reply = Nothing
         _written = False
         _form = Nothing
@@ -54,7 +55,7 @@ Friend Module DeviceHandleApi
         Dim words = _steps.Dequeue().Split({" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
         Select Case words(0).ToLowerInvariant()
             Case "plug"
-                _plugged = _devices.Count + 1
+                _plugged += 1
                 _devices(_plugged) = {Convert.ToInt32(words(1), 16), Convert.ToInt32(words(2), 16)}
                 _form.OnPlugged(_plugged)
             Case "unplug"
