@@ -21,6 +21,26 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub SettingsControlsAreUncoveredAndTheReadingFits()
+        Dim board As New Board()
+        Try
+            Dim settings = board.Settings
+            settings.Show()
+            For Each ctl As Control In {settings.BT_READ_EMISSIVITY, settings.BT_SET_EMISSIVITY, settings.BT_CHANGE_ID, settings.TextBox_Modify_E_Value, settings.TextBox_ID}
+                Dim centre = ctl.PointToScreen(New Point(ctl.Width \ 2, ctl.Height \ 2))
+                Dim hit As Control = settings
+                Do While hit.GetChildAtPoint(hit.PointToClient(centre)) IsNot Nothing
+                    hit = hit.GetChildAtPoint(hit.PointToClient(centre))
+                Loop
+                Assert.Same(ctl, hit)
+            Next
+            Assert.True(TextRenderer.MeasureText("0.95", settings.LB_EMISSIVITY.Font).Width <= settings.LB_EMISSIVITY.Width)
+        Finally
+            board.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReadEmissivityAsksTheBoardAndShowsItsReply()
         Dim board As New Board(Plug, "reply 00 AA 02 07 01 00", "reply 00 AA 02 07 01 5F")
         Try

@@ -96,7 +96,7 @@ Partial Class Form_Set
         Me.LB_EMISSIVITY.ForeColor = System.Drawing.Color.White
         Me.LB_EMISSIVITY.Location = New System.Drawing.Point(188, 41)
         Me.LB_EMISSIVITY.Name = "LB_EMISSIVITY"
-        Me.LB_EMISSIVITY.Size = New System.Drawing.Size(40, 33)
+        Me.LB_EMISSIVITY.Size = New System.Drawing.Size(100, 33)
         Me.LB_EMISSIVITY.TabIndex = 79
         Me.LB_EMISSIVITY.Text = "XX"
         '
@@ -153,7 +153,7 @@ Partial Class Form_Set
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.GroupBox1.ForeColor = System.Drawing.Color.White
-        Me.GroupBox1.Location = New System.Drawing.Point(11, 109)
+        Me.GroupBox1.Location = New System.Drawing.Point(11, 392)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(344, 98)
         Me.GroupBox1.TabIndex = 73
@@ -259,12 +259,12 @@ Partial Class Form_Set
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.BT_CHANGE_ID)
-        Me.Controls.Add(Me.BT_SET_EMISSIVITY)
+        Me.GroupBox2.Controls.Add(Me.BT_CHANGE_ID)
+        Me.GroupBox4.Controls.Add(Me.BT_SET_EMISSIVITY)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.PictureBox3)
-        Me.Controls.Add(Me.BT_READ_EMISSIVITY)
+        Me.GroupBox4.Controls.Add(Me.BT_READ_EMISSIVITY)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.TOP_bar)
