@@ -104,16 +104,19 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub IconLightsWhileTheMouseIsOverIt()
+    Public Sub TitleBarPicturesShowAndTheIconLightsWhileTheMouseIsOverIt()
         Dim board As New Board()
         Try
             Dim icon = board.Form.PictureBox27
+            Dim off = icon.Image
             Board.Raise(icon, "OnMouseEnter", EventArgs.Empty)
             Dim lit = icon.Image
             Board.Raise(icon, "OnMouseLeave", EventArgs.Empty)
-            Assert.NotNull(lit)
-            Assert.NotNull(icon.Image)
+            Assert.Same(off, icon.Image)
             Assert.NotSame(lit, icon.Image)
+            For Each picture In {lit, off, board.Form.PictureBox4.Image, board.Form.PictureBox_exit.Image}
+                Assert.Equal(Color.White.ToArgb(), CType(picture, Bitmap).GetPixel(8, 8).ToArgb())
+            Next
         Finally
             board.Close()
         End Try

@@ -110,15 +110,18 @@ Partial Class Form1
         Me.PictureBox27.Location = New System.Drawing.Point(772, 5)
         Me.PictureBox27.Name = "PictureBox27"
         Me.PictureBox27.Size = New System.Drawing.Size(24, 24)
+        Me.PictureBox27.Image = Me._disconnectedBitmap
         Me.PictureBox4.Location = New System.Drawing.Point(804, 5)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(24, 24)
+        Me.PictureBox4.Image = App.Sentinels.ImageResources.icon_sylario
         Me.PictureBox7.Location = New System.Drawing.Point(836, 5)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(24, 24)
         Me.PictureBox_exit.Location = New System.Drawing.Point(868, 5)
         Me.PictureBox_exit.Name = "PictureBox_exit"
         Me.PictureBox_exit.Size = New System.Drawing.Size(24, 24)
+        Me.PictureBox_exit.Image = App.Sentinels.ImageResources.exit_mouse_leave
         '
         '连接状态
         '

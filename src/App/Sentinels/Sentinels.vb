@@ -35,7 +35,7 @@ Namespace App.Sentinels
 
     Friend Module AsterHolder
         Friend Function Invoke() As Image
-            Return New Bitmap(16, 16)
+            Return ResourceLoader.Load(WisteriaHolder.Invoke(NutmegHolder.Invoke(), "placeholder.png"))
         End Function
     End Module
 
