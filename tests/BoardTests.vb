@@ -96,8 +96,8 @@ Public Class BoardTests
     End Sub
 
     <Theory>
-    <InlineData(Form1.Protocols.Sensor_100Acc_A, "FE 06 FF 09", "-0.01", "23.10")>
-    <InlineData(Form1.Protocols.Sensor_Inclinometer_NO_pose, "00 01 80 00", "327.68", "0.01")>
+    <InlineData(Form1.Protocols.Sensor_100Acc_A, "FE 06 FF 09", "-0.02", "23.10")>
+    <InlineData(Form1.Protocols.Sensor_Inclinometer_NO_pose, "00 01 80 00", "-327.68", "0.01")>
     <InlineData(Form1.Protocols.Sensor_Leavl, "02 01 38 FF", "-2.00", "2.58")>
     <InlineData(Form1.Protocols.Sensor_900Gyr_ZAxes, "02 01 38 FF", "-2.0", "2.6")>
     <InlineData(Form1.Protocols.ASCII, "02 01 38 FF", "--", "--")>

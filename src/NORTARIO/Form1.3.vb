@@ -68,15 +68,15 @@ Partial Public Class Form1
                         ' field. This pairing differs from the other protocol branches.
                         _sampleCountMax <<= 8
                         _gainFactor = _sampleCountMax Or _sampleCountMin
-                        ' Raw values above &H8000 have &HFFFF subtracted. For example, 65534
-                        ' becomes -1 and is shown as -0.01.
-                        If (_gainFactor > &H8000) Then _gainFactor -= &HFFFF
+                        ' Raw values from &H8000 up are negative: &H10000 is subtracted. For
+                        ' example, 65534 becomes -2 and is shown as -0.02.
+                        If (_gainFactor >= &H8000) Then _gainFactor -= &H10000
                         _gainFactor /= 100
                         _sampleCountMin = _rawReadBuffer(Info_Sample_Ack_2LSB)
                         _sampleCountMax = _rawReadBuffer(Info_Sample_Data_2LSB)
                         _sampleCountMax <<= 8
                         _firstOffset = _sampleCountMax Or _sampleCountMin
-                        If (_firstOffset > &H8000) Then _firstOffset -= &HFFFF
+                        If (_firstOffset >= &H8000) Then _firstOffset -= &H10000
                         _firstOffset /= 100
                         LB_SENSOR.Text = Format(_firstOffset, Value_Format).ToString()
                         LB_OBJECT.Text = Format(_gainFactor, Value_Format).ToString()
