@@ -135,6 +135,7 @@ Public Class BoardTests
     <Theory>
     <InlineData("99", "12", "31", True)>
     <InlineData("", "12", "14", False)>
+    <InlineData("-1", "12", "14", False)>
     <InlineData("100", "1", "1", False)>
     <InlineData("26", "13", "1", False)>
     <InlineData("26", "1", "32", False)>

@@ -59,9 +59,9 @@ Partial Public Class Form1
         ' Comparing a String with <> Nothing treats Nothing as empty text, so any blank box fails
         ' this check.
         If TB_YEAR_NEW.Text <> Nothing And TB_MONTH_NEW.Text <> Nothing And TB_DAY_NEW.Text <> Nothing Then
-            ' Each entry has its own upper limit. Blank and out-of-range input get the same
-            ' message.
-            If Val(TB_YEAR_NEW.Text) < MessageReader.ReadDouble(924) And Val(TB_MONTH_NEW.Text) < MessageReader.ReadDouble(932) And Val(TB_DAY_NEW.Text) < MessageReader.ReadDouble(940) Then
+            ' Each entry takes digits only and has its own upper limit. Blank, other and
+            ' out-of-range input get the same message.
+            If Not (TB_YEAR_NEW.Text & TB_MONTH_NEW.Text & TB_DAY_NEW.Text) Like "*[!0-9]*" And Val(TB_YEAR_NEW.Text) < MessageReader.ReadDouble(924) And Val(TB_MONTH_NEW.Text) < MessageReader.ReadDouble(932) And Val(TB_DAY_NEW.Text) < MessageReader.ReadDouble(940) Then
                 CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(948)), CByte(MessageReader.ReadInt32(952)), CByte(TB_YEAR_NEW.Text), CByte(TB_MONTH_NEW.Text), CByte(TB_DAY_NEW.Text))
                 Return
             End If
