@@ -19,15 +19,17 @@ Public Class MainWindowTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub OldPointsAreTrimmedFromBothSeriesAndValueLists()
+    <Theory>
+    <InlineData(-1.0)>
+    <InlineData(-20.0)>
+    Public Sub OldPointsAreTrimmedFromBothSeriesAndValueLists(lastAge As Double)
         Dim board As New Board()
         Try
             Dim form = board.Form
             Dim series = form.Chart1.Series
             Dim one = CType(Board.Field(form, "_channelOneValues").GetValue(form), List(Of Single))
             Dim two = CType(Board.Field(form, "_channelTwoValues").GetValue(form), List(Of Single))
-            For Each age In Enumerable.Repeat(-20.0, 101).Concat({-1.0})
+            For Each age In Enumerable.Repeat(-20.0, 101).Concat({lastAge})
                 series(0).Points.AddXY(Date.Now.AddSeconds(age).ToOADate(), 1)
                 series(1).Points.AddXY(Date.Now.AddSeconds(age).ToOADate(), 2)
                 one.Add(1)
@@ -36,7 +38,7 @@ Public Class MainWindowTests
             form.Show()
             Assert.True(Board.Pump(Function() series(0).Points.Count < 10))
             Assert.Equal({series(0).Points.Count, series(1).Points.Count, one.Count}, {two.Count, two.Count, two.Count})
-            Assert.True(series(0).Points(0).XValue > Date.Now.AddSeconds(-10).ToOADate())
+            Assert.True(series(0).Points(1).XValue > Date.Now.AddSeconds(-10).ToOADate())
             Assert.Equal(series(0).Points(0).XValue, form.Chart1.ChartAreas(0).AxisX.Minimum)
         Finally
             board.Close()

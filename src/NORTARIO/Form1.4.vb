@@ -25,8 +25,9 @@ Partial Public Class Form1
 
         If Chart1.Series(MessageReader.ReadInt32(764)).Points.Count > MessageReader.ReadInt32(768) Then
             ' Old readings are trimmed from both series and both value lists together, so the
-            ' peaks found above cover only what is still plotted.
-            Do While Chart1.Series(MessageReader.ReadInt32(820)).Points(MessageReader.ReadInt32(824)).XValue < _lastReadTime.AddSeconds(MessageReader.ReadDouble(828)).ToOADate()
+            ' peaks found above cover only what is still plotted. The last point always stays, so
+            ' after a pause longer than the window the reading from before it is kept.
+            Do While Chart1.Series(MessageReader.ReadInt32(820)).Points.Count > 1 AndAlso Chart1.Series(MessageReader.ReadInt32(820)).Points(MessageReader.ReadInt32(824)).XValue < _lastReadTime.AddSeconds(MessageReader.ReadDouble(828)).ToOADate()
                 Chart1.Series(MessageReader.ReadInt32(772)).Points.RemoveAt(MessageReader.ReadInt32(776))
                 Chart1.Series(MessageReader.ReadInt32(780)).Points.RemoveAt(MessageReader.ReadInt32(784))
                 Chart1.ChartAreas(MessageReader.ReadInt32(788)).AxisX.Minimum = Chart1.Series(MessageReader.ReadInt32(792)).Points(MessageReader.ReadInt32(796)).XValue
