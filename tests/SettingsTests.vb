@@ -71,6 +71,7 @@ Public Class SettingsTests
     <InlineData("0.99999", "00 AA 02 07 01 00 00 64 55")>
     <InlineData("0", "设置发射率超出范围")>
     <InlineData("1", "设置发射率超出范围")>
+    <InlineData("", "设置发射率超出范围")>
     Public Sub SetEmissivityWritesOnlyInRange(value As String, expected As String)
         Dim board As New Board(Plug)
         Try

@@ -62,9 +62,8 @@ Public Class Form_Set
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
                 Exit Sub
             End If
-            ' Both ends are inclusive. Empty or non-numeric text makes CDbl throw before any
-            ' message.
-            If CDbl(TextBox_Modify_E_Value.Text) >= 0.00001 And CDbl(TextBox_Modify_E_Value.Text) <= 0.99999 Then
+            ' Both ends are inclusive. Empty or non-numeric text gets the out-of-range message.
+            If IsNumeric(TextBox_Modify_E_Value.Text) AndAlso CDbl(TextBox_Modify_E_Value.Text) >= 0.00001 AndAlso CDbl(TextBox_Modify_E_Value.Text) <= 0.99999 Then
                 Flag_Send_H = &H7
                 Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, CByte(CDbl(TextBox_Modify_E_Value.Text) * State_Scale))
             Else
