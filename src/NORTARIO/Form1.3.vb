@@ -117,10 +117,12 @@ Partial Public Class Form1
                         ' entries.
                         If (_channelIndex >= Log_Max_Count) Then _channelIndex = 0
                         Try
-                            ' A failed append is ignored. The reading stays on screen, but the
-                            ' record is lost and the index has already moved on.
                             File.AppendAllText(_dataFilePath, _logRecord)
                         Catch ex As Exception
+                            ' A failed append stops logging and says why; the reading stays on
+                            ' screen, but this record is lost.
+                            CheckBox_FILE_SAVE.Checked = False
+                            MessageBox.Show(ex.Message)
                         End Try
                     End If
                 Case cmd_Set_Zero
