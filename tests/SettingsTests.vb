@@ -133,10 +133,13 @@ Public Class SettingsTests
             Dim form = board.Plugged()
             settings.BT_CHANGE_ID.PerformClick()
             Assert.StartsWith("00 AA 02 07 00 00 00 05 55", board.Written.Last())
-            form._deviceState = Disable
+            settings.TextBox_ID.Text = ""
             settings.BT_CHANGE_ID.PerformClick()
             board.WaitMessages(2)
-            Assert.Equal({NotConnected, Busy}, board.Messages)
+            form._deviceState = Disable
+            settings.BT_CHANGE_ID.PerformClick()
+            board.WaitMessages(3)
+            Assert.Equal({NotConnected, "设备ID超出范围", Busy}, board.Messages)
             Assert.Equal(2, board.Written.Length)
         Finally
             board.Close()

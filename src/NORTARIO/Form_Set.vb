@@ -78,7 +78,12 @@ Public Class Form_Set
         If Form1.main.DWBOARD_CONNECTION_Flag = True Then
             ' Sends when the board is ready: plugged, or a write was acknowledged.
             If CBool(Form1.main._deviceState) Then
-                Form1.main.SEND_CMD(&H7, 0, 0, 0, CByte(TextBox_ID.Text))
+                ' The ID goes out as one byte: an empty box or a number above 255 gets a message.
+                If Byte.TryParse(TextBox_ID.Text, Nothing) Then
+                    Form1.main.SEND_CMD(&H7, 0, 0, 0, CByte(TextBox_ID.Text))
+                Else
+                    Dim result As DialogResult = MessageBox.Show("设备ID超出范围")
+                End If
             Else
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
             End If
