@@ -79,8 +79,9 @@ Public Class Form_Set
             ' Sends when the board is ready: plugged, or a write was acknowledged.
             If CBool(Form1.main._deviceState) Then
                 ' The ID goes out as one byte: an empty box or a number above 255 gets a message.
-                If Byte.TryParse(TextBox_ID.Text, Nothing) Then
-                    Form1.main.SEND_CMD(&H7, 0, 0, 0, CByte(TextBox_ID.Text))
+                Dim id As Byte
+                If Byte.TryParse(TextBox_ID.Text, id) Then
+                    Form1.main.SEND_CMD(&H7, 0, 0, 0, id)
                 Else
                     Dim result As DialogResult = MessageBox.Show("设备ID超出范围")
                 End If
