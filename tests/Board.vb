@@ -29,7 +29,7 @@ Friend Class Board
 
     Public ReadOnly Property Settings As Form_Set
         Get
-            Return App.Sentinels.ApplicationResources.ResourceSet.Instance
+            Return My.MyProject.Forms.Form_Set
         End Get
     End Property
 

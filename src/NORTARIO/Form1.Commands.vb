@@ -45,15 +45,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OnReadClick(ByVal sender As Object, ByVal e As EventArgs)
-        CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(852)), DeviceId, CByte(MessageReader.ReadInt32(856)), CByte(MessageReader.ReadInt32(860)), CByte(MessageReader.ReadInt32(864)))
+        SEND_CMD(CByte(MessageReader.ReadInt32(852)), DeviceId, CByte(MessageReader.ReadInt32(856)), CByte(MessageReader.ReadInt32(860)), CByte(MessageReader.ReadInt32(864)))
     End Sub
 
     Private Sub OnCalibrateClick(ByVal sender As Object, ByVal e As EventArgs)
-        CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(868)), DeviceId, CByte(MessageReader.ReadInt32(872)), CByte(MessageReader.ReadInt32(876)), CByte(MessageReader.ReadInt32(880)))
+        SEND_CMD(CByte(MessageReader.ReadInt32(868)), DeviceId, CByte(MessageReader.ReadInt32(872)), CByte(MessageReader.ReadInt32(876)), CByte(MessageReader.ReadInt32(880)))
     End Sub
 
     Private Sub OnZeroClick(ByVal sender As Object, ByVal e As EventArgs)
-        CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(884)), DeviceId, CByte(MessageReader.ReadInt32(888)), CByte(MessageReader.ReadInt32(892)), CByte(MessageReader.ReadInt32(896)))
+        SEND_CMD(CByte(MessageReader.ReadInt32(884)), DeviceId, CByte(MessageReader.ReadInt32(888)), CByte(MessageReader.ReadInt32(892)), CByte(MessageReader.ReadInt32(896)))
     End Sub
 
     Private Sub OnSaveClick(ByVal sender As Object, ByVal e As EventArgs)
@@ -63,7 +63,7 @@ Partial Public Class Form1
             ' Each entry takes digits only and has its own upper limit. Blank, other and
             ' out-of-range input get the same message.
             If Not (TB_YEAR_NEW.Text & TB_MONTH_NEW.Text & TB_DAY_NEW.Text) Like "*[!0-9]*" And Val(TB_YEAR_NEW.Text) < MessageReader.ReadDouble(924) And Val(TB_MONTH_NEW.Text) < MessageReader.ReadDouble(932) And Val(TB_DAY_NEW.Text) < MessageReader.ReadDouble(940) Then
-                CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(948)), CByte(MessageReader.ReadInt32(952)), CByte(TB_YEAR_NEW.Text), CByte(TB_MONTH_NEW.Text), CByte(TB_DAY_NEW.Text))
+                SEND_CMD(CByte(MessageReader.ReadInt32(948)), CByte(MessageReader.ReadInt32(952)), CByte(TB_YEAR_NEW.Text), CByte(TB_MONTH_NEW.Text), CByte(TB_DAY_NEW.Text))
                 Return
             End If
             MessageBox.Show(ResourceText.GetString(754))
@@ -89,7 +89,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OnStartClick(ByVal sender As Object, ByVal e As EventArgs)
-        CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(1016)), CByte(MessageReader.ReadInt32(1020)), CByte(MessageReader.ReadInt32(1024)), CByte(MessageReader.ReadInt32(1028)), DeviceId)
+        SEND_CMD(CByte(MessageReader.ReadInt32(1016)), CByte(MessageReader.ReadInt32(1020)), CByte(MessageReader.ReadInt32(1024)), CByte(MessageReader.ReadInt32(1028)), DeviceId)
     End Sub
 
     Private Sub OnShowOnIcon(ByVal sender As Object, ByVal e As EventArgs)

@@ -11,31 +11,31 @@ Namespace NORTARIO
 #Region "窗体函数注册"
 
         Private Sub UpdateControlStates(sender As Object, e As EventArgs)
-            If BalsaHolder.Invoke(TeakHolder.Invoke(Me)) Then
-                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.ReadInt32(1292)), MessageReader.ReadInt32(1296))
+            If CheckBox_OBJECT.Checked Then
+                Chart1.Series(MessageReader.ReadInt32(1292)).Enabled = MessageReader.ReadInt32(1296)
             Else
-                Marker26.Invoke(Singleton105.Invoke(Singleton107.Invoke(VincaHolder.Invoke(Me)), MessageReader.ReadInt32(1300)), MessageReader.ReadInt32(1304))
+                Chart1.Series(MessageReader.ReadInt32(1300)).Enabled = MessageReader.ReadInt32(1304)
             End If
         End Sub
 
         Private Sub SendDeviceSettings(sender As Object, e As EventArgs)
             ' Or evaluates both operands, so both state reads always run, even when the first is
             ' already true.
-            If JasmineHolder.Invoke(Singleton042.Invoke(Me)) Or JasmineHolder.Invoke(Marker59.Invoke(Me)) Then
-                If Not SentinelHolderQuartz.Invoke(Marker133.Invoke(Me)) Then
+            If RadioButton_PLAY.Checked Or RadioButton_STOP.Checked Then
+                If Not CheckBox_EXPANSION.Checked Then
                     ' DeviceId goes out as-is in the settings command; it is 0 if it was never
                     ' assigned.
-                    CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(1308)), DeviceId, CByte(MessageReader.ReadInt32(1312)), CByte(MessageReader.ReadInt32(1316)), CByte(MessageReader.ReadInt32(1320)))
+                    SEND_CMD(CByte(MessageReader.ReadInt32(1308)), DeviceId, CByte(MessageReader.ReadInt32(1312)), CByte(MessageReader.ReadInt32(1316)), CByte(MessageReader.ReadInt32(1320)))
                     ' Option states are reset only after a send; a failed send skips the reset.
-                    Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.ReadInt32(1324) <> 0)
-                    Marker37.Invoke(Marker133.Invoke(Me), MessageReader.ReadInt32(1328) <> 0)
+                    GroupBox4.Enabled = MessageReader.ReadInt32(1324) <> 0
+                    CheckBox_EXPANSION.Checked = MessageReader.ReadInt32(1328) <> 0
                 End If
             End If
         End Sub
 
         Private Sub RefreshCheckStates(sender As Object, e As EventArgs)
-            Singleton109.Invoke(SentinelHolderPoplar.Invoke(Me), MessageReader.ReadInt32(1332) <> 0)
-            Marker37.Invoke(Marker133.Invoke(Me), MessageReader.ReadInt32(1336) <> 0)
+            GroupBox4.Enabled = MessageReader.ReadInt32(1332) <> 0
+            CheckBox_EXPANSION.Checked = MessageReader.ReadInt32(1336) <> 0
         End Sub
 
 #End Region

@@ -33,11 +33,10 @@ Namespace NORTARIO
         Private _appMutex As System.Threading.Mutex = New System.Threading.Mutex(MessageReader.ReadInt32(5032) <> 0, ResourceText.GetString(3197), _hasShownWarning)
 
         ''' <summary>
-        ''' The returned object must be an Image, or the cast throws while the form is being
-        ''' constructed. New Bitmap draws a separate copy of that image.
+        ''' New Bitmap draws a separate copy of each image.
         ''' </summary>
-        Private _connectedBitmap As Bitmap = New Bitmap(CType(AsterHolder.Invoke(), Image))
-        Private _disconnectedBitmap As Bitmap = New Bitmap(CType(Singleton020.Invoke(), Image))
+        Private _connectedBitmap As Bitmap = New Bitmap(IconImages.OnIcon())
+        Private _disconnectedBitmap As Bitmap = New Bitmap(IconImages.OffIcon())
 
         ''' <summary>
         ''' These Shared fields are common to every Form1 instance and read as 0 until assigned.
@@ -89,9 +88,9 @@ Namespace NORTARIO
 
         Private _deviceAddress As Byte
         Private _axisLimit As Single
-        Private _rawReadBuffer As Byte() = BufferFactory.Create(MessageReader.ReadInt32(5060))
-        Private _commandBuffer As Byte() = BufferFactory.Create(MessageReader.ReadInt32(5064))
-        Private _calibrationValues As Single() = FloatArrayFactory.Create(MessageReader.ReadInt32(5068))
+        Private _rawReadBuffer As Byte() = New Byte(MessageReader.ReadInt32(5060)) {}
+        Private _commandBuffer As Byte() = New Byte(MessageReader.ReadInt32(5064)) {}
+        Private _calibrationValues As Single() = New Single(MessageReader.ReadInt32(5068)) {}
         Private _sampleCountMax As UShort
         Private _sampleCountMin As UShort
         Private _offsetX As Short
@@ -153,18 +152,18 @@ Namespace NORTARIO
                 ' Read notification goes to the handle returned by GetHandle, not necessarily to
                 ' pHandle.
                 DeviceHandleApi.SetReadNotify(DeviceHandleApi.GetHandle(MessageReader.ReadInt32(36), MessageReader.ReadInt32(40)), MessageReader.ReadInt32(44) <> 0)
-                ApplicationResources.ResourceSet.Instance.Flag_Send_H = CByte(MessageReader.ReadInt32(48))
+                Form_Set.Flag_Send_H = CByte(MessageReader.ReadInt32(48))
                 _deviceState = CByte(MessageReader.ReadInt32(52))
-                SentinelHolderOnyx.Invoke(Marker36.Invoke(Me), ResourceLoader.Load(WisteriaHolder.Invoke(NutmegHolder.Invoke(), ResourceText.GetString(228))))
-                Singleton131.Invoke(SentinelHolderKunzite.Invoke(Me), Singleton045.Invoke(MessageReader.ReadInt32(56), MessageReader.ReadInt32(60), MessageReader.ReadInt32(64)))
-                Marker46.Invoke(SentinelHolderKunzite.Invoke(Me), ResourceText.GetString(262))
+                PictureBox1.Image = Image.FromStream(Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(ResourceText.GetString(228)))
+                LB_CONNECTION.ForeColor = Color.FromArgb(MessageReader.ReadInt32(56), MessageReader.ReadInt32(60), MessageReader.ReadInt32(64))
+                LB_CONNECTION.Text = ResourceText.GetString(262)
                 ' Each argument is narrowed with CByte, so every value must fit in 0 to 255.
-                CommsExeCmd.Run(Me, CByte(MessageReader.ReadInt32(68)), CByte(MessageReader.ReadInt32(72)), CByte(MessageReader.ReadInt32(76)), CByte(MessageReader.ReadInt32(80)), CByte(MessageReader.ReadInt32(84)))
-                Singleton109.Invoke(Marker95.Invoke(Me), MessageReader.ReadInt32(88) <> 0)
-                Singleton109.Invoke(Singleton046.Invoke(Me), MessageReader.ReadInt32(92) <> 0)
-                Singleton109.Invoke(Marker76.Invoke(ApplicationResources.ResourceSet.Instance), MessageReader.ReadInt32(96) <> 0)
-                Singleton109.Invoke(Singleton080.Invoke(ApplicationResources.ResourceSet.Instance), MessageReader.ReadInt32(100) <> 0)
-                Singleton109.Invoke(Singleton135.Invoke(ApplicationResources.ResourceSet.Instance), MessageReader.ReadInt32(104) <> 0)
+                SEND_CMD(CByte(MessageReader.ReadInt32(68)), CByte(MessageReader.ReadInt32(72)), CByte(MessageReader.ReadInt32(76)), CByte(MessageReader.ReadInt32(80)), CByte(MessageReader.ReadInt32(84)))
+                Panel1.Enabled = MessageReader.ReadInt32(88) <> 0
+                BT_MODIFY_DATE.Enabled = MessageReader.ReadInt32(92) <> 0
+                Form_Set.BT_READ_EMISSIVITY.Enabled = MessageReader.ReadInt32(96) <> 0
+                Form_Set.BT_SET_EMISSIVITY.Enabled = MessageReader.ReadInt32(100) <> 0
+                Form_Set.BT_CHANGE_ID.Enabled = MessageReader.ReadInt32(104) <> 0
                 ' This is set last, so the flag changes only after every step above completes. If
                 ' any earlier call throws, it keeps its previous value.
                 DWBOARD_CONNECTION_Flag = MessageReader.ReadInt32(108) <> 0
