@@ -50,7 +50,7 @@ Public Class MainWindowTests
         Dim board As New Board(Plug, "reply 00 AA 02 05 01 E8 06 09 09", "reply 00 AA 02 05 01 00 B8 00 0B", "reply 00 AA 02 05 01 00 01 00 00")
         Try
             Dim form = board.Form
-            Board.Field(form, "_channelIndex").SetValue(form, Log_Max_Count - 1)
+            Board.Field(form, "_logIndex").SetValue(form, Log_Max_Count - 1)
             form.CheckBox_FILE_SAVE.Checked = True
             Dim path = CStr(Board.Field(form, "_dataFilePath").GetValue(form))
             Assert.Equal(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar), IO.Path.GetDirectoryName(path))
@@ -150,7 +150,7 @@ Public Class MainWindowTests
             board.Settings.Show()
             form.CheckBox_SensorList.Checked = True
             Dim mutex = CType(Board.Field(form, "_appMutex").GetValue(form), Threading.Mutex)
-            Dim bitmap = CType(Board.Field(form, "_connectedBitmap").GetValue(form), Bitmap)
+            Dim bitmap = CType(Board.Field(form, "_onIconBitmap").GetValue(form), Bitmap)
             Board.Raise(form.PictureBox_exit, "OnClick", EventArgs.Empty)
             Assert.True(form.IsDisposed)
             Assert.Equal("00 AA 02 20 10 00 00 00 55", board.Written.Last().Substring(0, 26))

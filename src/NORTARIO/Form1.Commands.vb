@@ -8,8 +8,8 @@ Partial Public Class Form1
         _lastReadTime = Date.Now
         ' Both lists gain one value per tick, so their counts stay equal and match the two chart
         ' series.
-        _channelTwoValues.Add(_firstOffset)
-        _channelOneValues.Add(_gainFactor)
+        _channelTwoValues.Add(_sensorValue)
+        _channelOneValues.Add(_objectValue)
 
         ' The Y maximum follows whichever channel has the larger peak, plus a margin. Max() would
         ' throw on an empty list, but both lists have just gained a value.
@@ -93,30 +93,30 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OnShowOnIcon(ByVal sender As Object, ByVal e As EventArgs)
-        PictureBox27.Image = _connectedBitmap
+        PictureBox27.Image = _onIconBitmap
     End Sub
 
     Private Sub OnShowOffIcon(ByVal sender As Object, ByVal e As EventArgs)
-        PictureBox27.Image = _disconnectedBitmap
+        PictureBox27.Image = _offIconBitmap
     End Sub
 
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As EventArgs)
         ' Both status bitmaps are released before CloseDown runs.
-        _connectedBitmap.Dispose()
-        _disconnectedBitmap.Dispose()
+        _onIconBitmap.Dispose()
+        _offIconBitmap.Dispose()
         CloseDown()
     End Sub
 
     Private Sub OnPanMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
-        _graphOrigin = e.Location
+        _pressPoint = e.Location
     End Sub
 
     Private Sub OnPanMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
         If (CInt(e.Button) And MessageReader.ReadInt32(1032)) = MessageReader.ReadInt32(1036) Then
             ' This keeps the grab point under the cursor. For example, form X 100, pressed at 20,
             ' mouse now at 35: 100 - (20 - 35) = 115.
-            _dragPoint.X = Me.Location.X - (_graphOrigin.X - e.X)
-            _dragPoint.Y = Me.Location.Y - (_graphOrigin.Y - e.Y)
+            _dragPoint.X = Me.Location.X - (_pressPoint.X - e.X)
+            _dragPoint.Y = Me.Location.Y - (_pressPoint.Y - e.Y)
             Me.Location = _dragPoint
             ' Form_Set follows with a fixed horizontal offset and the same Y.
             _dragPoint.X = _dragPoint.X + MessageReader.ReadInt32(1040)

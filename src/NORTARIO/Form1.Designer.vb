@@ -110,7 +110,7 @@ Partial Class Form1
         Me.PictureBox27.Location = New System.Drawing.Point(772, 5)
         Me.PictureBox27.Name = "PictureBox27"
         Me.PictureBox27.Size = New System.Drawing.Size(24, 24)
-        Me.PictureBox27.Image = Me._disconnectedBitmap
+        Me.PictureBox27.Image = Me._offIconBitmap
         Me.PictureBox4.Location = New System.Drawing.Point(804, 5)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(24, 24)

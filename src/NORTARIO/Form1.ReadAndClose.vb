@@ -57,29 +57,29 @@ Partial Public Class Form1
                 Case Cmd_Scan
                     MessageBox.Show(ByteToHexString(_rawReadBuffer(Info_Addr)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_Code)) & Info_Space & ByteToHexString(_rawReadBuffer(Info_CRC)))
                 Case Cmd_State
-                    _lastCommand2 = _rawReadBuffer(Info_state)
-                    Form_Set.LB_EMISSIVITY.Text = CStr(_lastCommand2 / State_Scale)
+                    _emissivityState = _rawReadBuffer(Info_state)
+                    Form_Set.LB_EMISSIVITY.Text = CStr(_emissivityState / State_Scale)
                 Case Cmd_Sample
                     ' These range checks depend on the declaration order of the Protocols members.
                     If (Sensor_Protocol >= Protocols.Sensor_100Acc_A AndAlso Sensor_Protocol <= Protocols.Sensor_Inclinometer_NO_pose) Then
-                        _sampleCountMin = _rawReadBuffer(Info_Sample_Ack_LSB)
-                        _sampleCountMax = _rawReadBuffer(Info_Sample_Data_LSB)
+                        _unsignedLow = _rawReadBuffer(Info_Sample_Ack_LSB)
+                        _unsignedHigh = _rawReadBuffer(Info_Sample_Data_LSB)
                         ' The high byte comes from the Data field and the low byte from the Ack
                         ' field. This pairing differs from the other protocol branches.
-                        _sampleCountMax <<= 8
-                        _gainFactor = _sampleCountMax Or _sampleCountMin
+                        _unsignedHigh <<= 8
+                        _objectValue = _unsignedHigh Or _unsignedLow
                         ' Raw values from &H8000 up are negative: &H10000 is subtracted. For
                         ' example, 65534 becomes -2 and is shown as -0.02.
-                        If (_gainFactor >= &H8000) Then _gainFactor -= &H10000
-                        _gainFactor /= 100
-                        _sampleCountMin = _rawReadBuffer(Info_Sample_Ack_2LSB)
-                        _sampleCountMax = _rawReadBuffer(Info_Sample_Data_2LSB)
-                        _sampleCountMax <<= 8
-                        _firstOffset = _sampleCountMax Or _sampleCountMin
-                        If (_firstOffset >= &H8000) Then _firstOffset -= &H10000
-                        _firstOffset /= 100
-                        LB_SENSOR.Text = Format(_firstOffset, Value_Format).ToString()
-                        LB_OBJECT.Text = Format(_gainFactor, Value_Format).ToString()
+                        If (_objectValue >= &H8000) Then _objectValue -= &H10000
+                        _objectValue /= 100
+                        _unsignedLow = _rawReadBuffer(Info_Sample_Ack_2LSB)
+                        _unsignedHigh = _rawReadBuffer(Info_Sample_Data_2LSB)
+                        _unsignedHigh <<= 8
+                        _sensorValue = _unsignedHigh Or _unsignedLow
+                        If (_sensorValue >= &H8000) Then _sensorValue -= &H10000
+                        _sensorValue /= 100
+                        LB_SENSOR.Text = Format(_sensorValue, Value_Format)
+                        LB_OBJECT.Text = Format(_objectValue, Value_Format)
                     ElseIf (Sensor_Protocol = Protocols.Sensor_Leavl) Then
                         _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
@@ -87,35 +87,35 @@ Partial Public Class Form1
                         ' the sign. High &HFF and low &H38 give -200, shown as -2.00, with no
                         ' correction step.
                         _offsetX <<= 8
-                        _gainFactor = (_offsetX Or _offsetY) / 100
+                        _objectValue = (_offsetX Or _offsetY) / 100
                         _offsetY = _rawReadBuffer(Info_Sample_Ack_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
                         _offsetX <<= 8
-                        _firstOffset = (_offsetX Or _offsetY) / 100
-                        LB_SENSOR.Text = Format(_firstOffset, Value_Format).ToString()
-                        LB_OBJECT.Text = Format(_gainFactor, Value_Format).ToString()
+                        _sensorValue = (_offsetX Or _offsetY) / 100
+                        LB_SENSOR.Text = Format(_sensorValue, Value_Format)
+                        LB_OBJECT.Text = Format(_objectValue, Value_Format)
                     ElseIf (Sensor_Protocol >= Protocols.Sensor_100Gyr_A AndAlso Sensor_Protocol <= Protocols.Sensor_900Gyr_ZAxes) Then
                         _offsetY = _rawReadBuffer(Info_Sample_Data_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Data_2LSB)
                         _offsetX <<= 8
-                        _gainFactor = (_offsetX Or _offsetY) / 100
+                        _objectValue = (_offsetX Or _offsetY) / 100
                         _offsetY = _rawReadBuffer(Info_Sample_Ack_LSB)
                         _offsetX = _rawReadBuffer(Info_Sample_Ack_2LSB)
                         _offsetX <<= 8
-                        _firstOffset = (_offsetX Or _offsetY) / 100
-                        LB_SENSOR.Text = Format(_firstOffset, Gyro_Format).ToString()
-                        LB_OBJECT.Text = Format(_gainFactor, Gyro_Format).ToString()
+                        _sensorValue = (_offsetX Or _offsetY) / 100
+                        LB_SENSOR.Text = Format(_sensorValue, Gyro_Format)
+                        LB_OBJECT.Text = Format(_objectValue, Gyro_Format)
                     End If
                     ' This is cleared after every sample reply, even when no protocol branch
                     ' matched.
                     _lastCommand = Disable
                     If (_isLogging) Then
-                        _logRecord = Format(_channelIndex, Index_Format) & Format(Now, Time_Format)
+                        _logRecord = Format(_logIndex, Index_Format) & Format(Now, Time_Format)
                         _logRecord &= Log_Split & LB_OBJECT.Text & Log_Split_Value & LB_SENSOR.Text & EndLine
-                        _channelIndex += 1
+                        _logIndex += 1
                         ' The index wraps to 0, so record numbers repeat after Log_Max_Count
                         ' entries.
-                        If (_channelIndex >= Log_Max_Count) Then _channelIndex = 0
+                        If (_logIndex >= Log_Max_Count) Then _logIndex = 0
                         Try
                             File.AppendAllText(_dataFilePath, _logRecord)
                         Catch ex As Exception

@@ -7,7 +7,7 @@ Partial Public Class Form1
         ' ignored. And always evaluates both checks.
         If DeviceInfo.CheckDeviceInfo(pHandle) = DeviceType.DW_DEVICE And DeviceInfo.CheckDeviceCommandTargetInfo(pHandle) = DeviceCommandTargetType.DW_BOARD Then 'DWBOARD
 
-            Me.pictureBox1.Image = App.Sentinels.ImageResources.dwboard_off_20
+            Me.PictureBox1.Image = App.Sentinels.ImageResources.dwboard_off_20
             Me.PreviewPort_CB.Enabled = True
             TitleSerialNum_Disp()
             log.AppendText(String.Format("DWBOARD #{0} detached", pHandle))

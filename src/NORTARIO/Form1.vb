@@ -24,19 +24,19 @@ Namespace NORTARIO
         ''' </summary>
         Public Shared main As Form1
 
-        Private _hasShownWarning As Boolean
+        Private _createdMutex As Boolean
         ''' <summary>
-        ''' The third argument receives the mutex's createdNew result, so _hasShownWarning is True
+        ''' The third argument receives the mutex's createdNew result, so _createdMutex is True
         ''' only when this call created the named mutex. Initial ownership is granted only in that
         ''' case; if the mutex already exists, this thread does not own it.
         ''' </summary>
-        Private _appMutex As System.Threading.Mutex = New System.Threading.Mutex(MessageReader.ReadInt32(5032) <> 0, ResourceText.GetString(3197), _hasShownWarning)
+        Private _appMutex As System.Threading.Mutex = New System.Threading.Mutex(MessageReader.ReadInt32(5032) <> 0, ResourceText.GetString(3197), _createdMutex)
 
         ''' <summary>
         ''' New Bitmap draws a separate copy of each image.
         ''' </summary>
-        Private _connectedBitmap As Bitmap = New Bitmap(IconImages.OnIcon())
-        Private _disconnectedBitmap As Bitmap = New Bitmap(IconImages.OffIcon())
+        Private _onIconBitmap As Bitmap = New Bitmap(IconImages.OnIcon())
+        Private _offIconBitmap As Bitmap = New Bitmap(IconImages.OffIcon())
 
         ''' <summary>
         ''' These Shared fields are common to every Form1 instance and read as 0 until assigned.
@@ -71,7 +71,7 @@ Namespace NORTARIO
         ''' when InitializeComponent runs.
         ''' </summary>
         Private _isLogging As Boolean = (MessageReader.ReadInt32(5036) <> 0)
-        Private _channelIndex As Integer = MessageReader.ReadInt32(5040)
+        Private _logIndex As Integer = MessageReader.ReadInt32(5040)
         ''' <summary>
         ''' CByte raises OverflowException for any value outside 0 to 255, under VB's default
         ''' overflow checking, and this fails construction of the form.
@@ -91,8 +91,8 @@ Namespace NORTARIO
         Private _rawReadBuffer As Byte() = New Byte(MessageReader.ReadInt32(5060)) {}
         Private _commandBuffer As Byte() = New Byte(MessageReader.ReadInt32(5064)) {}
         Private _calibrationValues As Single() = New Single(MessageReader.ReadInt32(5068)) {}
-        Private _sampleCountMax As UShort
-        Private _sampleCountMin As UShort
+        Private _unsignedHigh As UShort
+        Private _unsignedLow As UShort
         Private _offsetX As Short
         Private _offsetY As Short
         Private _frameIndex As Integer
@@ -100,13 +100,13 @@ Namespace NORTARIO
         Private _gainX As Short
         Private _gainY As Short
         Private _statusFlags As Byte
-        Private _gainFactor As Single
-        Private _firstOffset As Single
-        Private _lastCommand2 As Byte
+        Private _objectValue As Single
+        Private _sensorValue As Single
+        Private _emissivityState As Byte
 
         Public DeviceId As Byte = CByte(MessageReader.ReadInt32(5072))
 
-        Private _graphOrigin As Point = New Point()
+        Private _pressPoint As Point = New Point()
         Private _dragPoint As Point = New Point()
         ''' <summary>
         ''' Both lists start empty for each new form.

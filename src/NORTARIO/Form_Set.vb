@@ -7,14 +7,13 @@ Public Class Form_Set
     Public Flag_Send_H As Byte = &H7
     Private p As Point
     ''' <summary>
-    ''' Handles TOP_bar despite its name. Stores the press point within the bar so the move handler
-    ''' can keep it under the cursor.
+    ''' Stores the press point within the bar so the move handler can keep it under the cursor.
     ''' </summary>
-    Private Sub PictureBox1_MouseDown_1(sender As Object, e As MouseEventArgs) Handles TOP_bar.MouseDown
+    Private Sub TOP_bar_MouseDown(sender As Object, e As MouseEventArgs) Handles TOP_bar.MouseDown
         p = e.Location
     End Sub
 
-    Private Sub PictureBox1_MouseMove_1(sender As Object, e As MouseEventArgs) Handles TOP_bar.MouseMove
+    Private Sub TOP_bar_MouseMove(sender As Object, e As MouseEventArgs) Handles TOP_bar.MouseMove
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             ' Pressed at (10,5) and moved to (14,5), the window shifts 4 right. The bar moves with
             ' it, so the offset returns to zero.
@@ -47,7 +46,7 @@ Public Class Form_Set
                 Dim result As DialogResult = MessageBox.Show("温湿度控制板设备正忙，请稍后再试")
                 Exit Sub
             End If
-            Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, 0)
+            Form1.main.SEND_CMD(Cmd_State, Form1.main.DeviceId, 0, 0, 0)
         Else
             Dim result As DialogResult = MessageBox.Show("设备未连接上，请重试")
         End If
@@ -65,7 +64,7 @@ Public Class Form_Set
             ' Both ends are inclusive. Empty or non-numeric text gets the out-of-range message.
             If IsNumeric(TextBox_Modify_E_Value.Text) AndAlso CDbl(TextBox_Modify_E_Value.Text) >= 0.00001 AndAlso CDbl(TextBox_Modify_E_Value.Text) <= 0.99999 Then
                 Flag_Send_H = &H7
-                Form1.main.SEND_CMD(&H7, Form1.main.DeviceId, 0, 0, CByte(CDbl(TextBox_Modify_E_Value.Text) * State_Scale))
+                Form1.main.SEND_CMD(Cmd_State, Form1.main.DeviceId, 0, 0, CByte(CDbl(TextBox_Modify_E_Value.Text) * State_Scale))
             Else
                 Dim result As DialogResult = MessageBox.Show("设置发射率超出范围")
             End If
@@ -81,7 +80,7 @@ Public Class Form_Set
                 ' The ID goes out as one byte: an empty box or a number above 255 gets a message.
                 Dim id As Byte
                 If Byte.TryParse(TextBox_ID.Text, id) Then
-                    Form1.main.SEND_CMD(&H7, 0, 0, 0, id)
+                    Form1.main.SEND_CMD(Cmd_State, 0, 0, 0, id)
                 Else
                     Dim result As DialogResult = MessageBox.Show("设备ID超出范围")
                 End If
